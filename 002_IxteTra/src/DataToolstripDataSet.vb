@@ -1,0 +1,2 @@
+Partial Class DataToolstripDataSet
+End Class

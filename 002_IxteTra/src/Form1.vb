@@ -1,0 +1,39 @@
+Public Class Form1
+    Private Sub TesttableBindingNavigatorSaveItem_Click(sender As System.Object, e As System.EventArgs) Handles TesttableBindingNavigatorSaveItem.Click
+        ' Validate and EndEdit first push the focused field and pending row into the table, or
+        ' UpdateAll misses them.
+        Me.Validate()
+        Me.TesttableBindingSource.EndEdit()
+        Me.TableAdapterManager.UpdateAll(Me.DataToolstripDataSet)
+
+    End Sub
+
+    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        Me.TesttableTableAdapter.Fill(Me.DataToolstripDataSet.Testtable)
+    End Sub
+
+    Private Sub TesttableBindingSource_PositionChanged(sender As Object, e As EventArgs) Handles TesttableBindingSource.PositionChanged
+        If TesttableBindingSource.Current IsNot Nothing Then
+            lblRowstate.Text = TesttableBindingSource.Current.row.rowstate.ToString
+        End If
+    End Sub
+
+
+    ''' <summary>
+    ''' Set before InitializeComponent so the form's resources and the number and date formats load
+    ''' in English.
+    ''' </summary>
+    Public Sub New()
+
+        ' Dieser Aufruf ist für den Designer erforderlich.
+        System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("EN")
+        System.Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("EN")
+
+        InitializeComponent()
+
+        ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
+
+    End Sub
+
+
+End Class

@@ -1,0 +1,57 @@
+Partial Class DataToolbar
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents btDuplicate As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btReject As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents btSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btBookmark As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents btSort As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btDelete As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents mnRejectCurrent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnRejectFiltered As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnRejectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnDeleteCurrent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnDeleteFiltered As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnDeleteAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents comboSortColumn As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents mnSortASC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnSortDESC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btFilter As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents comboFilterColumn As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents comboFilterOperand As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents tbFilterValue As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents mnFilterActivate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnFilterDeactivate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnQuicker As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnSlower As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnReset As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnAutoSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnBookmarkCurrent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnJump As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents TimerAutoMove As System.Windows.Forms.Timer
+    Friend WithEvents lblPosition As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tbPosition As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnHilfe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FilterFeldToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OperandToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WertToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SortierFeldToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TS As System.Windows.Forms.ToolStrip
+    Private WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnFilterMem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnFilterMem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnFilterMem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnFilterMem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnFilterMem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+End Class
