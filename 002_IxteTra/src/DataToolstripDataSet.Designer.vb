@@ -782,3 +782,144 @@ Partial Public Class DataToolstripDataSet
         End Property
     End Class
 End Class
+
+Namespace DataToolstripDataSetTableAdapters
+    
+    '''<summary>
+    '''Reads table Testtable from the SQLite database that My.Settings.DataToolstripConnectionString names.
+    '''</summary>
+    Partial Public Class TesttableTableAdapter
+        Inherits Global.System.ComponentModel.Component
+        
+        Private _clearBeforeFill As Boolean = true
+        
+        Public Property ClearBeforeFill() As Boolean
+            Get
+                Return Me._clearBeforeFill
+            End Get
+            Set
+                Me._clearBeforeFill = value
+            End Set
+        End Property
+        
+        Friend Function CreateConnection() As Global.Mono.Data.Sqlite.SqliteConnection
+            Return New Global.Mono.Data.Sqlite.SqliteConnection(Global.IxteTra.My.MySettings.Default.DataToolstripConnectionString)
+        End Function
+        
+        Public Overridable Function Fill(ByVal dataTable As DataToolstripDataSet.TesttableDataTable) As Integer
+            If Me.ClearBeforeFill Then
+                dataTable.Clear
+            End If
+            Using connection As Global.Mono.Data.Sqlite.SqliteConnection = Me.CreateConnection, _
+                  adapter As New Global.Mono.Data.Sqlite.SqliteDataAdapter("SELECT ID, Chars, Number_int, Number_numeric, DateTimeStamp, Picture FROM Testtable", connection)
+                Return adapter.Fill(dataTable)
+            End Using
+        End Function
+        
+        '''<summary>
+        '''Writes one added, changed or deleted row; changed and deleted rows are found by their original ID.
+        '''</summary>
+        Friend Function UpdateRow(ByVal row As Global.System.Data.DataRow, ByVal transaction As Global.Mono.Data.Sqlite.SqliteTransaction) As Integer
+            Dim command As Global.Mono.Data.Sqlite.SqliteCommand = transaction.Connection.CreateCommand
+            command.Transaction = transaction
+            Select Case row.RowState
+                Case Global.System.Data.DataRowState.Added
+                    command.CommandText = "INSERT INTO Testtable (ID, Chars, Number_int, Number_numeric, DateTimeStamp, Picture) VALUES (@ID, @Chars, @Number_int, @Number_numeric, @DateTimeStamp, @Picture)"
+                Case Global.System.Data.DataRowState.Modified
+                    command.CommandText = "UPDATE Testtable SET ID = @ID, Chars = @Chars, Number_int = @Number_int, Number_numeric = @Number_numeric, DateTimeStamp = @DateTimeStamp, Picture = @Picture WHERE ID = @Original_ID"
+                Case Else
+                    command.CommandText = "DELETE FROM Testtable WHERE ID = @Original_ID"
+            End Select
+            If (row.RowState <> Global.System.Data.DataRowState.Deleted) Then
+                For Each column As Global.System.Data.DataColumn In row.Table.Columns
+                    command.Parameters.AddWithValue("@" & column.ColumnName, row(column))
+                Next
+            End If
+            If (row.RowState <> Global.System.Data.DataRowState.Added) Then
+                command.Parameters.AddWithValue("@Original_ID", row("ID", Global.System.Data.DataRowVersion.Original))
+            End If
+            Return command.ExecuteNonQuery
+        End Function
+    End Class
+    
+    '''<summary>
+    '''Writes the changes of a DataToolstripDataSet to the database in one transaction.
+    '''</summary>
+    Partial Public Class TableAdapterManager
+        Inherits Global.System.ComponentModel.Component
+        
+        Private _updateOrder As UpdateOrderOption
+        
+        Private _testtableTableAdapter As TesttableTableAdapter
+        
+        Private _backupDataSetBeforeUpdate As Boolean
+        
+        Public Property UpdateOrder() As UpdateOrderOption
+            Get
+                Return Me._updateOrder
+            End Get
+            Set
+                Me._updateOrder = value
+            End Set
+        End Property
+        
+        Public Property TesttableTableAdapter() As TesttableTableAdapter
+            Get
+                Return Me._testtableTableAdapter
+            End Get
+            Set
+                Me._testtableTableAdapter = value
+            End Set
+        End Property
+        
+        '''<summary>
+        '''Rows are accepted only after the transaction commits, so a failed update leaves the DataSet as it was either way.
+        '''</summary>
+        Public Property BackupDataSetBeforeUpdate() As Boolean
+            Get
+                Return Me._backupDataSetBeforeUpdate
+            End Get
+            Set
+                Me._backupDataSetBeforeUpdate = value
+            End Set
+        End Property
+        
+        '''<summary>
+        '''Writes added, changed and deleted rows in the order UpdateOrder names and returns the number of rows written.
+        '''</summary>
+        Public Overridable Function UpdateAll(ByVal dataSet As DataToolstripDataSet) As Integer
+            Dim states As Global.System.Data.DataRowState()
+            If (Me.UpdateOrder = UpdateOrderOption.InsertUpdateDelete) Then
+                states = New Global.System.Data.DataRowState() {Global.System.Data.DataRowState.Added, Global.System.Data.DataRowState.Modified, Global.System.Data.DataRowState.Deleted}
+            Else
+                states = New Global.System.Data.DataRowState() {Global.System.Data.DataRowState.Modified, Global.System.Data.DataRowState.Added, Global.System.Data.DataRowState.Deleted}
+            End If
+            Dim written As New Global.System.Collections.Generic.List(Of Global.System.Data.DataRow)
+            Dim result As Integer = 0
+            Using connection As Global.Mono.Data.Sqlite.SqliteConnection = Me.TesttableTableAdapter.CreateConnection
+                connection.Open
+                Using transaction As Global.Mono.Data.Sqlite.SqliteTransaction = connection.BeginTransaction
+                    'DataRowState Added, Modified and Deleted have the values of DataViewRowState Added, ModifiedCurrent and Deleted.
+                    For Each state As Global.System.Data.DataRowState In states
+                        For Each row As Global.System.Data.DataRow In dataSet.Testtable.Select("", "", CType(state, Global.System.Data.DataViewRowState))
+                            result = (result + Me.TesttableTableAdapter.UpdateRow(row, transaction))
+                            written.Add(row)
+                        Next
+                    Next
+                    transaction.Commit
+                End Using
+            End Using
+            For Each row As Global.System.Data.DataRow In written
+                row.AcceptChanges
+            Next
+            Return result
+        End Function
+        
+        Public Enum UpdateOrderOption
+            
+            InsertUpdateDelete = 0
+            
+            UpdateInsertDelete = 1
+        End Enum
+    End Class
+End Namespace

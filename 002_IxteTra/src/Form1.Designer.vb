@@ -304,12 +304,12 @@ Partial Class Form1
         'DataToolbar1
         '
         Me.DataToolbar1.advSBar = True
-        Me.DataToolbar1.AlignItems = RensaTra.DataToolbar.AlignToolbarItems.Center
+        Me.DataToolbar1.AlignItems = RensaTra.DataToolbar.AlignToolbarItems.centered
         Me.DataToolbar1.autoSave = True
         resources.ApplyResources(Me.DataToolbar1, "DataToolbar1")
         Me.DataToolbar1.BookmarkedPosition = -1
         Me.DataToolbar1.BS = Me.TesttableBindingSource
-        Me.DataToolbar1.ButtonSize = RensaTra.DataToolbar.ToolbarButtonWidth.Normal
+        Me.DataToolbar1.ButtonSize = RensaTra.DataToolbar.ToolbarButtonWidth.medium
         Me.DataToolbar1.FilterColumns = "ID,ID;Chars,Text"
         Me.DataToolbar1.Filterstring = Nothing
         Me.DataToolbar1.HighValueColumn = ""

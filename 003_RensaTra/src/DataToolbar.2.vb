@@ -520,6 +520,15 @@ Partial Public Class DataToolbar
         End Try
     End Sub
 
+    ' Hooked in DataToolbar_Load: an edit that starts in a grid or a bound control marks the row.
+    Private Sub oDGV_beforeEdit(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs)
+        isDirty()
+    End Sub
+
+    Private Sub oCtrl_beforeEdit(ByVal sender As Object, ByVal e As System.EventArgs)
+        isDirty()
+    End Sub
+
     Private Sub DataToolbar_DockChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DockChanged
         On Error Resume Next
         ' Docking changes the available width, so the alignment is recalculated.
