@@ -13,7 +13,9 @@ Public Class Form1
     End Sub
 
     Private Sub TesttableBindingSource_PositionChanged(sender As Object, e As EventArgs) Handles TesttableBindingSource.PositionChanged
-        If TesttableBindingSource.Current IsNot Nothing Then
+        ' Under Mono a reset that fills an empty list raises PositionChanged while Position is
+        ' still -1, and Current then throws instead of returning Nothing.
+        If TesttableBindingSource.Position > -1 AndAlso TesttableBindingSource.Current IsNot Nothing Then
             lblRowstate.Text = TesttableBindingSource.Current.row.rowstate.ToString
         End If
     End Sub
@@ -32,6 +34,10 @@ Public Class Form1
         InitializeComponent()
 
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
+        ' Under Mono the grid takes its new-row line for a row the user adds when an empty list
+        ' fills (at Load, or when a filter is lifted) and adds a stray row, so rows are added
+        ' through the navigator and the toolbar.
+        TesttableDataGridView.AllowUserToAddRows = False
 
     End Sub
 
