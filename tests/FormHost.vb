@@ -38,6 +38,14 @@ Public Module FormHost
         Return Nothing
     End Function
 
+    ''' <summary>Fills in the filter menu and activates the filter.</summary>
+    Public Sub Filter(ByVal toolbar As Control, ByVal column As String, ByVal operand As String, ByVal value As String)
+        CType(Item(toolbar, "comboFilterColumn"), ToolStripComboBox).SelectedItem = column
+        CType(Item(toolbar, "comboFilterOperand"), ToolStripComboBox).SelectedItem = operand
+        Item(toolbar, "tbFilterValue").Text = value
+        Item(toolbar, "mnFilterActivate").PerformClick()
+    End Sub
+
     Public Function Grid(ByVal form As Form) As DataGridView
         Return CType(Find(form, "TesttableDataGridView"), DataGridView)
     End Function

@@ -9,6 +9,9 @@ Imports Mono.Data.Sqlite
 ''' </summary>
 Public Module TestDatabase
 
+    ''' <summary>The file that the last Create made.</summary>
+    Public Current As String
+
     Public Function Create() As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), "DataToolstripTests", Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
@@ -21,6 +24,7 @@ Public Module TestDatabase
             End Using
         End Using
         AppDomain.CurrentDomain.SetData("DataDirectory", folder)
+        Current = file
         Return file
     End Function
 

@@ -38,6 +38,13 @@ Public Class Form1
         ' fills (at Load, or when a filter is lifted) and adds a stray row, so rows are added
         ' through the navigator and the toolbar.
         TesttableDataGridView.AllowUserToAddRows = False
+        ' Mono's Binding constructor drops formattingEnabled, and a DBNull date then throws out of
+        ' every move to a new row: set it as InitializeComponent asks.
+        For Each bound As Control In Controls
+            For Each field As Binding In bound.DataBindings
+                field.FormattingEnabled = True
+            Next
+        Next
 
     End Sub
 

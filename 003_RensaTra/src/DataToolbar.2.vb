@@ -277,7 +277,8 @@ Partial Public Class DataToolbar
                                 RaiseEvent UserExit(105, BS.Current)   ' Event fires only if an user allowes a saving
                                 If Not killAction Then
                                     Message(106, rm.GetString("String5"))
-                                    BS.Sort = value
+                                    ' Mono's BindingSource finds no column whose name is in brackets.
+                                    BS.Sort = value.Replace("[", "").Replace("]", "")
                                     Message(106, rm.GetString("String6"))
                                 Else
                                     Message(106, rm.GetString("String20"))
@@ -570,6 +571,12 @@ Partial Public Class DataToolbar
     Private Sub mnSlower_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnSlower.Click
         On Error Resume Next
         TimerAutoMove.Interval = TimerAutoMove.Interval + 1000
+    End Sub
+
+    Private Sub mnAutoSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnAutoSave.Click
+        On Error Resume Next
+        ' CheckOnClick has already flipped the check mark; autoSave takes the new state.
+        autoSave = mnAutoSave.Checked
     End Sub
 
     Private Sub mnReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnReset.Click

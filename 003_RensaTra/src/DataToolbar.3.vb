@@ -426,6 +426,8 @@ Partial Public Class DataToolbar
             If Not killAction Then
                 ' AddNew makes the new row BS.Current, so the lines below write into the new row.
                 BS.AddNew()
+                ' Mono's BindingSource.AddNew leaves the position where it was; the new row is last.
+                BS.Position = BS.Count - 1
                 If HighValueColumn <> "" Then
                     BS.Current.row.beginedit()
                     ' When HighValueColumn is set, the new row gets the column's current maximum
@@ -457,6 +459,7 @@ Partial Public Class DataToolbar
                     Dim rowOriginal As DataRow = BS.Current.row
                     Dim rowNew As DataRow
                     BS.AddNew()
+                    BS.Position = BS.Count - 1
                     If HighValueColumn <> "" Then
                         strHighValueColumn = HighValueColumn
                         ' The next value is computed once, before any field of the new row is

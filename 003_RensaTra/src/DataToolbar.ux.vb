@@ -86,13 +86,13 @@ Partial Public Class DataToolbar
                 If advSBar = True Then
                     oFRM.advancedStatusstrip1.ProgBarMin = 0
                     oFRM.advancedStatusstrip1.ProgBarMax = iCount
-                    oFRM.advancedStatusstrip1.ProgBarVis.visible = True
+                    oFRM.advancedStatusstrip1.ProgBarVisible = True
                 End If
                 Dim i As Integer
                 ' The end value is read once at loop start, so the loop runs for the original
                 ' count even though the view shrinks.
                 For i = 0 To DV.Count - 1
-                    If advSBar Then oFRM.advancedStatusstrip1.ProgBarValue.value = i
+                    If advSBar Then oFRM.advancedStatusstrip1.ProgBarValue = i
                     Dim r As DataRow
                     ' Always item 0. After RejectChanges a modified row becomes Unchanged and an
                     ' added row is removed, so either way the row leaves the view. For example, 3
@@ -100,7 +100,7 @@ Partial Public Class DataToolbar
                     r = DV.Item(0).Row
                     r.RejectChanges()
                 Next
-                If advSBar = True Then oFRM.advancedStatusstrip1.ProgBarVis.visible = False
+                If advSBar = True Then oFRM.advancedStatusstrip1.ProgBarVisible = False
                 Message(1013, rm.GetString("String9"))
             Else
                 Message(1013, rm.GetString("String20"))
@@ -186,17 +186,17 @@ Partial Public Class DataToolbar
                     If advSBar = True Then
                         oFRM.advancedStatusstrip1.ProgBarMin = 0
                         oFRM.advancedStatusstrip1.ProgBarMax = iCount
-                        oFRM.advancedStatusstrip1.ProgBarVisible.visible = True
+                        oFRM.advancedStatusstrip1.ProgBarVisible = True
                     End If
                     ' RemoveCurrent moves the current item to a remaining row, so the loop runs
                     ' until the filtered list is empty. The progress value counts removed rows:
                     ' with iCount 5 and 3 rows left it shows 2.
                     Do While BS.Count > 0
-                        If advSBar Then oFRM.advancedStatusstrip1.ProgBarValue.value = iCount - BS.Count
+                        If advSBar Then oFRM.advancedStatusstrip1.ProgBarValue = iCount - BS.Count
                         BS.RemoveCurrent()
                     Loop
                     BookmarkedPosition = -1
-                    If advSBar = True Then oFRM.advancedStatusstrip1.ProgBarVisible.visible = False
+                    If advSBar = True Then oFRM.advancedStatusstrip1.ProgBarVisible = False
                     Message(1023, rm.GetString("15"))
                 End If
             Else : Message(1023, rm.GetString("String20"))
