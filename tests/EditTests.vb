@@ -68,7 +68,7 @@ Public Class EditTests
             AddHandler toolbar.DTmessage, Sub(no, text) said.Add(no)
             Row(toolbar, "3")("Chars") = "Cranberry"
             Item(toolbar, "btSave").PerformClick()
-            Assert.Equal("Cranberry", TestDatabase.Query(TestDatabase.Current, "SELECT Chars FROM Testtable WHERE ID = '3'").Rows(0)(0))
+            Assert.Equal("Cranberry", TestDatabase.SavedChars("3"))
             Assert.Equal(DataRowState.Unchanged, Row(toolbar, "3").RowState)
             Assert.Equal(toolbar.rm.GetString("String2"), StripMessage(form))
             Assert.Equal({10000, 10000}, said.ToArray())
@@ -90,7 +90,7 @@ Public Class EditTests
             Assert.Equal(toolbar.rm.GetString("String20"), StripMessage(form))
             Item(toolbar, "btSave").PerformClick()
             Assert.Equal(DataRowState.Unchanged, Row(toolbar, "3").RowState)
-            Assert.Equal("Cranberry", TestDatabase.Query(TestDatabase.Current, "SELECT Chars FROM Testtable WHERE ID = '3'").Rows(0)(0))
+            Assert.Equal("Cranberry", TestDatabase.SavedChars("3"))
         End Using
     End Sub
 
@@ -110,7 +110,7 @@ Public Class EditTests
             Assert.True(toolbar.autoSave)
             Filter(toolbar, "Text", "<>", "Banana")
             Assert.Equal(DataRowState.Unchanged, Row(toolbar, "3").RowState)
-            Assert.Equal("Cranberry", TestDatabase.Query(TestDatabase.Current, "SELECT Chars FROM Testtable WHERE ID = '3'").Rows(0)(0))
+            Assert.Equal("Cranberry", TestDatabase.SavedChars("3"))
         End Using
     End Sub
 

@@ -25,7 +25,7 @@ Public Class TableAdapterTests
 
     <Fact>
     Public Sub UpdateAllWritesAddedChangedAndDeletedRows()
-        Dim file As String = TestDatabase.Create()
+        TestDatabase.Create()
         Dim ds As New DataToolstripDataSet()
         Dim adapter As New TesttableTableAdapter()
         Dim manager As New TableAdapterManager() With {.TesttableTableAdapter = adapter, .UpdateOrder = TableAdapterManager.UpdateOrderOption.InsertUpdateDelete}
@@ -49,12 +49,12 @@ Public Class TableAdapterTests
         Assert.Equal(5.5D, added.Number_numeric)
         Assert.Equal(New Date(2026, 5, 1, 10, 0, 0), added.DateTimeStamp)
         Assert.Equal("pic.png", added.Picture)
-        Assert.Equal("Apple", TestDatabase.Query(file, "SELECT Chars FROM Testtable WHERE ID = '1'").Rows(0)(0))
+        Assert.Equal("Apple", TestDatabase.SavedChars("1"))
     End Sub
 
     <Fact>
     Public Sub UpdateAllWritesNothingWhenOneRowFails()
-        Dim file As String = TestDatabase.Create()
+        TestDatabase.Create()
         Dim ds As New DataToolstripDataSet()
         Dim adapter As New TesttableTableAdapter()
         Dim manager As New TableAdapterManager() With {.TesttableTableAdapter = adapter}
@@ -66,7 +66,7 @@ Public Class TableAdapterTests
 
         Assert.ThrowsAny(Of Exception)(Function() manager.UpdateAll(ds))
         Assert.True(ds.HasChanges())
-        Assert.Equal(0, TestDatabase.Query(file, "SELECT * FROM Testtable WHERE ID = '6'").Rows.Count)
+        Assert.Null(TestDatabase.SavedChars("6"))
     End Sub
 
 End Class

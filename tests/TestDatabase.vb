@@ -37,4 +37,13 @@ Public Module TestDatabase
         Return table
     End Function
 
+    ''' <summary>Chars of the row with the given ID, as the database holds it.</summary>
+    Public Function SavedChars(ByVal id As String) As Object
+        Using connection As New SqliteConnection("Data Source=" & Current), command As New SqliteCommand("SELECT Chars FROM Testtable WHERE ID = @ID", connection)
+            command.Parameters.AddWithValue("@ID", id)
+            connection.Open()
+            Return command.ExecuteScalar()
+        End Using
+    End Function
+
 End Module
