@@ -424,9 +424,9 @@ Partial Public Class DataToolbar
             Cursor.Current = Cursors.WaitCursor
             RaiseEvent UserExit(1081, BS.Current)
             If Not killAction Then
-                ' AddNew makes the new row BS.Current, so the lines below write into the new row.
+                ' The new row comes last and the position moves there (Mono's AddNew leaves it where
+                ' it was), so the lines below write into the new row.
                 BS.AddNew()
-                ' Mono's BindingSource.AddNew leaves the position where it was; the new row is last.
                 BS.Position = BS.Count - 1
                 If HighValueColumn <> "" Then
                     BS.Current.row.beginedit()
