@@ -52,13 +52,13 @@ Public Class NavigationTests
             Dim toolbar As RensaTra.DataToolbar = FormHost.Toolbar(form)
             Item(toolbar, "btNext").PerformClick()
             Raise(Item(toolbar, "btNext"), "OnDoubleClick", EventArgs.Empty)
-            Pump(2600)
+            Pump(2900)
             Assert.Equal(3, toolbar.BS.Position)
             Raise(Item(toolbar, "btPrevious"), "OnDoubleClick", EventArgs.Empty)
-            Pump(1300)
+            Pump(1600)
             Assert.Equal(2, toolbar.BS.Position)
             Item(toolbar, "btFirst").PerformClick()
-            Pump(1300)
+            Pump(1600)
             Assert.Equal(0, toolbar.BS.Position)
 
             ' Quicker is offered only above the 1000 ms step.

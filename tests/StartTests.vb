@@ -5,7 +5,13 @@ Public Class StartTests
 
     <Fact>
     Public Sub Form1ShowsTheSampleRowsAndEnablesTheToolbar()
-        Using form As IxteTra.Form1 = FormHost.ShowForm1()
+        TestDatabase.Create()
+        Using form As New IxteTra.Form1()
+            Dim errors As New List(Of Integer)
+            AddHandler Toolbar(form).DTerror, Sub(no, text) errors.Add(no)
+            form.Show()
+            Application.DoEvents()
+            Assert.Empty(errors)
             Assert.Equal(4, Grid(form).Rows.Count)
             Assert.Equal("Apple", Grid(form).Rows(0).Cells(1).Value)
             Assert.Equal("1", Find(form, "IDTextBox").Text)

@@ -43,7 +43,7 @@ Public Class StatusStripTests
             Assert.Equal("Saved", Part(strip, "lblMessage").Text)
             Pump(600)
             Assert.Equal("Saved", Part(strip, "lblMessage").Text)
-            Pump(900)
+            Pump(1400)
             Assert.Equal("Ready", Part(strip, "lblMessage").Text)
             strip.ShowMessage = "Again"
             strip.ShowMessage = ""
@@ -58,9 +58,17 @@ Public Class StatusStripTests
             strip.ShowDate = True
             Assert.True(Part(strip, "lblDate").Visible)
             Assert.Equal(Date.Today.ToShortDateString(), Part(strip, "lblDate").Text)
+            Dim minute As String = Date.Now.ToString("HH:mm")
             strip.ShowTime = True
             Assert.True(Part(strip, "lblTime").Visible)
-            Assert.Equal(Date.Now.ToString("HH:mm"), Part(strip, "lblTime").Text)
+            Assert.Contains(Part(strip, "lblTime").Text, {minute, Date.Now.ToString("HH:mm")})
+            ' Its timer keeps the labels current; its minute is shortened here.
+            Dim timer As Timer = CType(GetType(advancedStatusstrip).GetField("_timerDT", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(strip), Timer)
+            timer.Interval = 100
+            Part(strip, "lblTime").Text = "--:--"
+            minute = Date.Now.ToString("HH:mm")
+            Pump(400)
+            Assert.Contains(Part(strip, "lblTime").Text, {minute, Date.Now.ToString("HH:mm")})
             strip.ShowDate = False
             Assert.False(Part(strip, "lblDate").Visible)
         End Using

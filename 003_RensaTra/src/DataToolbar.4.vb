@@ -266,7 +266,9 @@ Partial Public Class DataToolbar
 
             'show image
 
-            If Not IsNothing(BS.Current) Then
+            ' Under Mono a reset that fills an empty list raises PositionChanged while Position is
+            ' still -1, and Current then throws instead of returning Nothing.
+            If BS.Position > -1 AndAlso Not IsNothing(BS.Current) Then
 
                 With BS
 
