@@ -1,5 +1,3 @@
-Imports IxteTra
-
 Public Class EditTests
 
     Private Shared Function Row(ByVal toolbar As RensaTra.DataToolbar, ByVal id As String) As DataRow

@@ -1,5 +1,3 @@
-Imports IxteTra
-
 Public Class FilterTests
 
     Private Const AllColumns As String = "ID,ID;Chars,Text;Number_int,Number;DateTimeStamp,Date"

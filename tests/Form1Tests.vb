@@ -1,5 +1,3 @@
-Imports IxteTra
-
 Public Class Form1Tests
 
     <Fact>

@@ -1,5 +1,3 @@
-Imports IxteTra
-
 ''' <summary>
 ''' Shows Form1 over a fresh database, as the program starts it, and finds the controls and
 ''' toolbar items of the form by name.

@@ -1,5 +1,3 @@
-Imports IxteTra
-
 Public Class NavigationTests
 
     <Fact>

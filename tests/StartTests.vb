@@ -1,6 +1,3 @@
-Imports System.Globalization
-Imports System.Threading
-
 Public Class StartTests
 
     <Fact>
@@ -25,13 +22,13 @@ Public Class StartTests
     <InlineData("de-DE", "Datenbankverbindung erfolgreich geschlossen")>
     <InlineData("en-US", "Database connection successfully closed")>
     Public Sub TheToolbarTakesItsTextsFromTheCultureAtConstruction(ByVal culture As String, ByVal expected As String)
-        Dim before As CultureInfo = Thread.CurrentThread.CurrentCulture
+        Dim before As CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Dim toolbar As RensaTra.DataToolbar
         Try
-            Thread.CurrentThread.CurrentCulture = New CultureInfo(culture)
+            Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo(culture)
             toolbar = New RensaTra.DataToolbar()
         Finally
-            Thread.CurrentThread.CurrentCulture = before
+            Threading.Thread.CurrentThread.CurrentCulture = before
         End Try
         Dim said As String = Nothing
         AddHandler toolbar.DTmessage, Sub(no, text) said = text

@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports GarlaDex
-
 Public Class StatusStripTests
 
     Private Shared Function Show(ByVal strip As advancedStatusstrip) As Form

@@ -1,6 +1,3 @@
-Imports IxteTra
-Imports IxteTra.DataToolstripDataSetTableAdapters
-
 Public Class TableAdapterTests
 
     <Fact>

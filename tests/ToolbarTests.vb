@@ -1,6 +1,3 @@
-Imports System.IO
-Imports IxteTra
-
 Public Class ToolbarTests
 
     <Fact>

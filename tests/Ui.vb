@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' What a user does that WinForms has no public call for: waiting on timers, answering a modal
 ''' MsgBox or InputBox, a key press, a double click or a hover.
