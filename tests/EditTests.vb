@@ -1,17 +1,5 @@
 Public Class EditTests
 
-    Private Shared Function Row(ByVal toolbar As RensaTra.DataToolbar, ByVal id As String) As DataRow
-        Return CType(toolbar.BS.DataSource, DataSet).Tables("Testtable").Select("ID = '" & id & "'")(0)
-    End Function
-
-    Private Shared Function Strip(ByVal form As Form) As GarlaDex.advancedStatusstrip
-        Return CType(Find(form, "advancedStatusstrip1"), GarlaDex.advancedStatusstrip)
-    End Function
-
-    Private Shared Function StripMessage(ByVal form As Form) As String
-        Return CType(Find(Strip(form), "StatusStrip1"), StatusStrip).Items("lblMessage").Text
-    End Function
-
     <Fact>
     Public Sub TheStateButtonsTooltipFollowsTheCurrentRow()
         Using form As Form1 = FormHost.ShowForm1()
@@ -68,7 +56,7 @@ Public Class EditTests
             Item(toolbar, "btSave").PerformClick()
             Assert.Equal("Cranberry", TestDatabase.SavedChars("3"))
             Assert.Equal(DataRowState.Unchanged, Row(toolbar, "3").RowState)
-            Assert.Equal(toolbar.rm.GetString("String2"), StripMessage(form))
+            Assert.Equal(toolbar.rm.GetString("String2"), StripLabel(form).Text)
             Assert.Equal({10000, 10000}, said.ToArray())
         End Using
     End Sub
@@ -85,7 +73,7 @@ Public Class EditTests
             Row(toolbar, "3")("Chars") = "Cranberry"
             Item(toolbar, "btSave").PerformClick()
             Assert.Equal(DataRowState.Modified, Row(toolbar, "3").RowState)
-            Assert.Equal(toolbar.rm.GetString("String20"), StripMessage(form))
+            Assert.Equal(toolbar.rm.GetString("String20"), StripLabel(form).Text)
             Item(toolbar, "btSave").PerformClick()
             Assert.Equal(DataRowState.Unchanged, Row(toolbar, "3").RowState)
             Assert.Equal("Cranberry", TestDatabase.SavedChars("3"))

@@ -13,7 +13,7 @@ Public Class Form1Tests
             added("Chars") = "Fig"
             bs.Position = 0
             navigator.Items("BindingNavigatorDeleteItem").PerformClick()
-            CType(bs(bs.Find("ID", "2")), DataRowView).Row("Chars") = "Blueberry"
+            Row(Toolbar(form), "2")("Chars") = "Blueberry"
 
             navigator.Items("TesttableBindingNavigatorSaveItem").PerformClick()
 

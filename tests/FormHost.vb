@@ -48,6 +48,20 @@ Public Module FormHost
         Return CType(Find(form, "TesttableDataGridView"), DataGridView)
     End Function
 
+    ''' <summary>The row of Testtable with the given ID.</summary>
+    Public Function Row(ByVal toolbar As RensaTra.DataToolbar, ByVal id As String) As DataRow
+        Return CType(toolbar.BS.DataSource, DataSet).Tables("Testtable").Select("ID = '" & id & "'")(0)
+    End Function
+
+    Public Function Strip(ByVal form As Form) As GarlaDex.advancedStatusstrip
+        Return CType(Find(form, "advancedStatusstrip1"), GarlaDex.advancedStatusstrip)
+    End Function
+
+    ''' <summary>The message label of the form's status strip.</summary>
+    Public Function StripLabel(ByVal form As Form) As ToolStripItem
+        Return CType(Find(Strip(form), "StatusStrip1"), StatusStrip).Items("lblMessage")
+    End Function
+
     Public Function Source(ByVal form As Form1) As BindingSource
         Return Toolbar(form).BS
     End Function

@@ -72,7 +72,7 @@ Public Class ToolbarTests
     Public Sub EventsReachTheHostAndMessagesItsStatusStrip()
         Using form As Form1 = FormHost.ShowForm1()
             Dim toolbar As RensaTra.DataToolbar = FormHost.Toolbar(form)
-            Dim label As ToolStripItem = CType(Find(form, "StatusStrip1"), StatusStrip).Items("lblMessage")
+            Dim label As ToolStripItem = StripLabel(form)
             Dim exits As New List(Of String), messages As New List(Of String), errors As New List(Of Integer)
             AddHandler toolbar.UserExit, Sub(no, current) exits.Add(no & " " & CType(current, DataRowView)("ID"))
             AddHandler toolbar.DTmessage, Sub(no, text) messages.Add(no & " " & text)
