@@ -6,8 +6,6 @@ Public Class Form1Tests
             Dim navigator As ToolStrip = CType(Find(form, "TesttableBindingNavigator"), ToolStrip)
             Dim bs As BindingSource = Source(form)
             navigator.Items("BindingNavigatorAddNewItem").PerformClick()
-            ' Under Mono the new row is not made current: the user moves to it.
-            navigator.Items("BindingNavigatorMoveLastItem").PerformClick()
             Dim added As DataRowView = CType(bs.Current, DataRowView)
             added("ID") = "7"
             added("Chars") = "Fig"
@@ -21,6 +19,67 @@ Public Class Form1Tests
             Assert.Equal({"2", "3", "4", "7"}, db.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString()).ToArray())
             Assert.Equal("Blueberry", db.Rows(0)(1))
             Assert.Equal("Fig", db.Rows(3)(1))
+        End Using
+    End Sub
+
+    ''' <summary>Selects all of a field, as a user would, and types over it.</summary>
+    Private Shared Sub TypeInto(ByVal form As Form, ByVal field As String, ByVal text As String)
+        Dim box As TextBox = CType(Find(form, field), TextBox)
+        box.SelectAll()
+        TypeText(box, text)
+    End Sub
+
+    <Fact>
+    Public Sub TextTypedIntoAFieldStaysInTheRowWhenTheToolbarMoves()
+        Using form As Form1 = FormHost.ShowForm1()
+            Dim toolbar As RensaTra.DataToolbar = FormHost.Toolbar(form)
+            TypeInto(form, "CharsTextBox", "Apricot")
+            Item(toolbar, "btNext").PerformClick()
+            Item(toolbar, "btPrevious").PerformClick()
+            Assert.Equal("Apricot", Find(form, "CharsTextBox").Text)
+            Assert.Equal("Apricot", Row(toolbar, "1")("Chars"))
+            ' Showing a row writes nothing into it.
+            Assert.Equal(DataRowState.Unchanged, Row(toolbar, "2").RowState)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheNavigatorsSaveWritesTheTextTypedIntoAField()
+        Using form As Form1 = FormHost.ShowForm1()
+            TypeInto(form, "CharsTextBox", "Apricot")
+            CType(Find(form, "TesttableBindingNavigator"), ToolStrip).Items("TesttableBindingNavigatorSaveItem").PerformClick()
+            Assert.Equal("Apricot", TestDatabase.SavedChars("1"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EitherSaveWritesTheTextTypedIntoAGridCell()
+        Using form As Form1 = FormHost.ShowForm1()
+            Dim grid As DataGridView = FormHost.Grid(form)
+            Dim saves As ToolStripItem() = {Item(Toolbar(form), "btSave"), CType(Find(form, "TesttableBindingNavigator"), ToolStrip).Items("TesttableBindingNavigatorSaveItem")}
+            For row As Integer = 0 To 1
+                grid.CurrentCell = grid(1, row)
+                grid.BeginEdit(True)
+                TypeText(grid.EditingControl, "Zed")
+                saves(row).PerformClick()
+                Assert.False(grid.IsCurrentCellInEditMode)
+                Assert.Equal("Zed", TestDatabase.SavedChars(CStr(row + 1)))
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheNavigatorsAddShowsTheNewRowToTypeInto()
+        Using form As Form1 = FormHost.ShowForm1()
+            Dim navigator As ToolStrip = CType(Find(form, "TesttableBindingNavigator"), ToolStrip)
+            navigator.Items("BindingNavigatorAddNewItem").PerformClick()
+            Assert.Equal(4, Source(form).Position)
+            Assert.Equal("", Find(form, "IDTextBox").Text)
+            TypeInto(form, "IDTextBox", "10")
+            TypeInto(form, "CharsTextBox", "Lime")
+            navigator.Items("TesttableBindingNavigatorSaveItem").PerformClick()
+            Assert.Equal("Lime", TestDatabase.SavedChars("10"))
+            Assert.Equal("Apple", TestDatabase.SavedChars("1"))
         End Using
     End Sub
 

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' What a user does that WinForms has no public call for: waiting on timers, answering a modal
-''' MsgBox or InputBox, a key press, a double click or a hover.
+''' MsgBox or InputBox, typing, a key press, a double click or a hover.
 ''' </summary>
 Public Module Ui
 
@@ -39,6 +39,17 @@ Public Module Ui
     ''' <summary>Raises a protected On... method, as the user's mouse or keyboard would.</summary>
     Public Sub Raise(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
         target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
+    End Sub
+
+    ''' <summary>
+    ''' Types text into a text box, over its selection, as the keyboard does under Mono: one WM_CHAR
+    ''' message a key.
+    ''' </summary>
+    Public Sub TypeText(ByVal box As Control, ByVal text As String)
+        Dim wndProc As MethodInfo = box.GetType().GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
+        For Each key As Char In text
+            wndProc.Invoke(box, {Message.Create(box.Handle, &H102, New IntPtr(AscW(key)), IntPtr.Zero)})
+        Next
     End Sub
 
     ''' <summary>Presses a key in a tool strip text box; returns whether the key was refused.</summary>

@@ -1,8 +1,9 @@
 Public Class Form1
     Private Sub TesttableBindingNavigatorSaveItem_Click(sender As System.Object, e As System.EventArgs) Handles TesttableBindingNavigatorSaveItem.Click
         ' Validate and EndEdit first push the focused field and pending row into the table, or
-        ' UpdateAll misses them.
+        ' UpdateAll misses them. Mono's Validate commits no open cell edit of the grid.
         Me.Validate()
+        Me.TesttableDataGridView.EndEdit()
         Me.TesttableBindingSource.EndEdit()
         Me.TableAdapterManager.UpdateAll(Me.DataToolstripDataSet)
 
@@ -20,6 +21,47 @@ Public Class Form1
         End If
     End Sub
 
+
+    ''' <summary>
+    ''' Mono's CurrencyManager does not pull a field's typed text into the row when the position
+    ''' moves, nor does its ContainerControl.Validate before a save, so each key the user types is
+    ''' written at once. Only typing sets Modified: Mono's bindings would also write back the value
+    ''' that each move shows, and mark that row Modified.
+    ''' </summary>
+    Private Sub Field_ModifiedChanged(sender As Object, e As EventArgs)
+        Dim box As TextBox = CType(sender, TextBox)
+        If box.Modified Then
+            box.DataBindings("Text").WriteValue()
+            box.Modified = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Before the toolbar saves (UserExit 10000): Mono's ValidateChildren commits no open cell edit
+    ''' of the grid.
+    ''' </summary>
+    Private Sub DataToolbar1_UserExit(ActionNO As Integer, ActionObject As Object) Handles DataToolbar1.UserExit
+        If ActionNO = 10000 Then TesttableDataGridView.EndEdit()
+    End Sub
+
+    ''' <summary>
+    ''' Mono's CurrencyManager does not show the fields a value written into a row being edited (by
+    ''' the grid, or the toolbar's UpdateColumn), and the toolbar's ValidateChildren would write
+    ''' their old values back over it.
+    ''' </summary>
+    Private Sub Testtable_ColumnChanged(sender As Object, e As DataColumnChangeEventArgs)
+        For Each field As Binding In BindingContext(TesttableBindingSource).Bindings
+            If field.BindingMemberInfo.BindingField = e.Column.ColumnName Then field.ReadValue()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Mono's BindingSource.AddNew leaves the position where it was, so the fields would still show
+    ''' the current row: move to the new row, which comes last.
+    ''' </summary>
+    Private Sub BindingNavigatorAddNewItem_Click(sender As Object, e As EventArgs)
+        TesttableBindingSource.Position = TesttableBindingSource.Count - 1
+    End Sub
 
     ''' <summary>
     ''' Set before InitializeComponent so the form's resources and the number and date formats load
@@ -44,7 +86,11 @@ Public Class Form1
             For Each field As Binding In bound.DataBindings
                 field.FormattingEnabled = True
             Next
+            If TypeOf bound Is TextBox Then AddHandler CType(bound, TextBox).ModifiedChanged, AddressOf Field_ModifiedChanged
         Next
+        AddHandler DataToolstripDataSet.Testtable.ColumnChanged, AddressOf Testtable_ColumnChanged
+        ' Hooked here, after the navigator's own handler that adds the row.
+        AddHandler BindingNavigatorAddNewItem.Click, AddressOf BindingNavigatorAddNewItem_Click
 
     End Sub
 
