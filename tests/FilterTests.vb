@@ -28,6 +28,24 @@ Public Class FilterTests
     End Sub
 
     <Fact>
+    Public Sub AFilterFromTheLastRowLeavesTheToolbarWorking()
+        Using form As Form1 = FormHost.ShowForm1()
+            Dim toolbar As RensaTra.DataToolbar = FormHost.Toolbar(form)
+            Dim errors As New List(Of Integer)
+            AddHandler toolbar.DTerror, Sub(no, text) errors.Add(no)
+            Item(toolbar, "btLast").PerformClick()
+            Filter(toolbar, "Text", "=", "Banana")
+            Assert.Equal(1, Grid(form).Rows.Count)
+            Assert.Equal("Banana", CType(toolbar.BS.Current, DataRowView)("Chars"))
+            Item(toolbar, "btFirst").PerformClick()
+            Item(toolbar, "btFilter").PerformClick()
+            Item(toolbar, "mnFilterDeactivate").PerformClick()
+            Assert.Equal(4, Grid(form).Rows.Count)
+            Assert.Empty(errors)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheCriterionIsWrittenForTheColumnsType()
         Using form As Form1 = FormHost.ShowForm1()
             Dim toolbar As RensaTra.DataToolbar = FormHost.Toolbar(form)

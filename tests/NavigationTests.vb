@@ -33,11 +33,11 @@ Public Class NavigationTests
             Assert.Equal("2|4", Item(toolbar, "lblPosition").Text)
 
             Item(toolbar, "lblPosition").PerformClick()
-            Dim box As ToolStripItem = Item(toolbar, "tbPosition")
-            Assert.True(box.Visible)
-            Assert.True(Press(box, "x"c))
-            box.Text = "3"
-            Press(box, ChrW(13))
+            Dim box As ToolStripTextBox = CType(Item(toolbar, "tbPosition"), ToolStripTextBox)
+            ' The user clicks into the box that shows in the label's place, and a letter is refused.
+            Dim bounds As Rectangle = box.Bounds
+            Assert.Same(box, box.Owner.GetItemAt(bounds.X + bounds.Width \ 2, bounds.Y + bounds.Height \ 2))
+            TypeText(box.TextBox, "x3" & vbCr)
             Assert.Equal("Cherry", CType(toolbar.BS.Current, DataRowView)("Chars"))
             Assert.Equal(2, toolbar.BS.Position)
             Assert.False(box.Visible)

@@ -169,6 +169,9 @@ Partial Public Class DataToolbar
                             ' rows.
                             If autoSave Then saveChanges()
                             Message(104, rm.GetString("String3"))
+                            ' Mono's CurrencyManager leaves a position past the end of a list that the
+                            ' filter shortens, and Current then throws: start from the first row.
+                            BS.MoveFirst()
                             BS.Filter = value
                             Message(104, rm.GetString("String4"))
                             btFilter.Image = My.Resources.DBFilterActive

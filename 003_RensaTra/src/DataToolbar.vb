@@ -18,6 +18,9 @@ Partial Public Class DataToolbar
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        ' Mono lays a ToolStripTextBox out as wide as its text, so the empty position box would be
+        ' 0 wide: keep it at least as wide as designed.
+        tbPosition.TextBox.MinimumSize = New System.Drawing.Size(tbPosition.Width, 0)
     End Sub
 
     'UserControl overrides dispose to clean up the component list.
