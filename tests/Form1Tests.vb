@@ -1,32 +1,31 @@
 Public Class Form1Tests
 
+    ''' <summary>Selects all of a field, as a user would, and types over it.</summary>
+    Private Shared Sub TypeInto(ByVal form As Form, ByVal field As String, ByVal text As String)
+        Dim box As TextBox = CType(Find(form, field), TextBox)
+        box.SelectAll()
+        TypeText(box, text)
+    End Sub
+
     <Fact>
     Public Sub TheNavigatorsSaveButtonWritesAddedChangedAndDeletedRows()
         Using form As Form1 = FormHost.ShowForm1()
-            Dim navigator As ToolStrip = CType(Find(form, "TesttableBindingNavigator"), ToolStrip)
             Dim bs As BindingSource = Source(form)
-            navigator.Items("BindingNavigatorAddNewItem").PerformClick()
+            NavigatorItem(form, "BindingNavigatorAddNewItem").PerformClick()
             Dim added As DataRowView = CType(bs.Current, DataRowView)
             added("ID") = "7"
             added("Chars") = "Fig"
             bs.Position = 0
-            navigator.Items("BindingNavigatorDeleteItem").PerformClick()
+            NavigatorItem(form, "BindingNavigatorDeleteItem").PerformClick()
             Row(Toolbar(form), "2")("Chars") = "Blueberry"
 
-            navigator.Items("TesttableBindingNavigatorSaveItem").PerformClick()
+            NavigatorItem(form, "TesttableBindingNavigatorSaveItem").PerformClick()
 
             Dim db As DataTable = TestDatabase.Query(TestDatabase.Current, "SELECT ID, Chars FROM Testtable ORDER BY ID")
             Assert.Equal({"2", "3", "4", "7"}, db.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString()).ToArray())
             Assert.Equal("Blueberry", db.Rows(0)(1))
             Assert.Equal("Fig", db.Rows(3)(1))
         End Using
-    End Sub
-
-    ''' <summary>Selects all of a field, as a user would, and types over it.</summary>
-    Private Shared Sub TypeInto(ByVal form As Form, ByVal field As String, ByVal text As String)
-        Dim box As TextBox = CType(Find(form, field), TextBox)
-        box.SelectAll()
-        TypeText(box, text)
     End Sub
 
     <Fact>
@@ -47,7 +46,7 @@ Public Class Form1Tests
     Public Sub TheNavigatorsSaveWritesTheTextTypedIntoAField()
         Using form As Form1 = FormHost.ShowForm1()
             TypeInto(form, "CharsTextBox", "Apricot")
-            CType(Find(form, "TesttableBindingNavigator"), ToolStrip).Items("TesttableBindingNavigatorSaveItem").PerformClick()
+            NavigatorItem(form, "TesttableBindingNavigatorSaveItem").PerformClick()
             Assert.Equal("Apricot", TestDatabase.SavedChars("1"))
         End Using
     End Sub
@@ -56,7 +55,7 @@ Public Class Form1Tests
     Public Sub EitherSaveWritesTheTextTypedIntoAGridCell()
         Using form As Form1 = FormHost.ShowForm1()
             Dim grid As DataGridView = FormHost.Grid(form)
-            Dim saves As ToolStripItem() = {Item(Toolbar(form), "btSave"), CType(Find(form, "TesttableBindingNavigator"), ToolStrip).Items("TesttableBindingNavigatorSaveItem")}
+            Dim saves As ToolStripItem() = {Item(Toolbar(form), "btSave"), NavigatorItem(form, "TesttableBindingNavigatorSaveItem")}
             For row As Integer = 0 To 1
                 grid.CurrentCell = grid(1, row)
                 grid.BeginEdit(True)
@@ -71,13 +70,12 @@ Public Class Form1Tests
     <Fact>
     Public Sub TheNavigatorsAddShowsTheNewRowToTypeInto()
         Using form As Form1 = FormHost.ShowForm1()
-            Dim navigator As ToolStrip = CType(Find(form, "TesttableBindingNavigator"), ToolStrip)
-            navigator.Items("BindingNavigatorAddNewItem").PerformClick()
+            NavigatorItem(form, "BindingNavigatorAddNewItem").PerformClick()
             Assert.Equal(4, Source(form).Position)
             Assert.Equal("", Find(form, "IDTextBox").Text)
             TypeInto(form, "IDTextBox", "10")
             TypeInto(form, "CharsTextBox", "Lime")
-            navigator.Items("TesttableBindingNavigatorSaveItem").PerformClick()
+            NavigatorItem(form, "TesttableBindingNavigatorSaveItem").PerformClick()
             Assert.Equal("Lime", TestDatabase.SavedChars("10"))
             Assert.Equal("Apple", TestDatabase.SavedChars("1"))
         End Using
@@ -88,11 +86,10 @@ Public Class Form1Tests
         Using form As Form1 = FormHost.ShowForm1()
             Dim bs As BindingSource = Source(form)
             CType(bs(1), DataRowView).Row("Chars") = "Blueberry"
-            Dim navigator As ToolStrip = CType(Find(form, "TesttableBindingNavigator"), ToolStrip)
 
-            navigator.Items("BindingNavigatorMoveNextItem").PerformClick()
+            NavigatorItem(form, "BindingNavigatorMoveNextItem").PerformClick()
             Assert.Equal("Modified", Find(form, "lblRowstate").Text)
-            navigator.Items("BindingNavigatorMovePreviousItem").PerformClick()
+            NavigatorItem(form, "BindingNavigatorMovePreviousItem").PerformClick()
             Assert.Equal("Unchanged", Find(form, "lblRowstate").Text)
         End Using
     End Sub

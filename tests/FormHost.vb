@@ -44,6 +44,11 @@ Public Module FormHost
         Item(toolbar, "mnFilterActivate").PerformClick()
     End Sub
 
+    ''' <summary>An item of the form's BindingNavigator.</summary>
+    Public Function NavigatorItem(ByVal form As Form, ByVal name As String) As ToolStripItem
+        Return CType(Find(form, "TesttableBindingNavigator"), ToolStrip).Items(name)
+    End Function
+
     Public Function Grid(ByVal form As Form) As DataGridView
         Return CType(Find(form, "TesttableDataGridView"), DataGridView)
     End Function
