@@ -82,6 +82,53 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub TheCursorLeavesTheUntouchedEmptyNumberOfANewRow()
+        Using form As Form1 = FormHost.ShowForm1()
+            Item(Toolbar(form), "btAddNew").PerformClick()
+            Find(form, "Number_intTextBox").Focus()
+            Find(form, "IDTextBox").Focus()
+            Assert.True(Find(form, "IDTextBox").Focused)
+            TypeInto(form, "IDTextBox", "11")
+            Find(form, "CharsTextBox").Focus()
+            TypeInto(form, "CharsTextBox", "Plum")
+            Item(Toolbar(form), "btSave").PerformClick()
+            Assert.Equal("Plum", TestDatabase.SavedChars("11"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ADatePickedStaysInTheRowAndReachesTheDatabase()
+        Using form As Form1 = FormHost.ShowForm1()
+            Dim picker As Control = Find(form, "DateTimeStampDateTimePicker")
+            picker.Focus()
+            For Each key As Keys In {Keys.Right, Keys.Down, Keys.Down}
+                Raise(picker, "OnKeyDown", New KeyEventArgs(key))
+            Next
+            Dim picked As Date = CType(picker, DateTimePicker).Value
+            Assert.True(picked < Date.Today)
+            Item(Toolbar(form), "btNext").PerformClick()
+            Item(Toolbar(form), "btPrevious").PerformClick()
+            Assert.Equal(picked, CType(picker, DateTimePicker).Value)
+            Assert.Equal(DataRowState.Unchanged, Row(Toolbar(form), "2").RowState)
+            NavigatorItem(form, "TesttableBindingNavigatorSaveItem").PerformClick()
+            Dim db As DataTable = TestDatabase.Query(TestDatabase.Current, "SELECT DateTimeStamp FROM Testtable ORDER BY ID")
+            Assert.Equal(picked, CDate(db.Rows(0)(0)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EnterInTheNavigatorsPositionBoxMovesToTheTypedRow()
+        Using form As Form1 = FormHost.ShowForm1()
+            Dim box As TextBox = CType(NavigatorItem(form, "BindingNavigatorPositionItem"), ToolStripTextBox).TextBox
+            box.Focus()
+            box.SelectAll()
+            TypeText(box, "3")
+            Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+            Assert.Equal("3", Find(form, "IDTextBox").Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheRowStateLabelFollowsThePosition()
         Using form As Form1 = FormHost.ShowForm1()
             Dim bs As BindingSource = Source(form)

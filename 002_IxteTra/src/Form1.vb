@@ -37,6 +37,33 @@ Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' Mono's Binding parses a field that is left even when the user did not change it, and the
+    ''' empty number of a new row then fails as an Int32 and holds the cursor. A field that shows
+    ''' what its row holds has nothing to write.
+    ''' </summary>
+    Private Sub Field_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
+        Dim box As TextBox = CType(sender, TextBox)
+        If e.Cancel AndAlso TesttableBindingSource.Current(box.DataBindings("Text").BindingMemberInfo.BindingField).ToString = box.Text Then e.Cancel = False
+    End Sub
+
+    ''' <summary>
+    ''' A date the user picks, written at once for the reasons of Field_ModifiedChanged. The picker
+    ''' has no Modified flag: a value that differs from the row's is the user's, not a move's.
+    ''' </summary>
+    Private Sub DateTimeStampDateTimePicker_ValueChanged(sender As Object, e As EventArgs) Handles DateTimeStampDateTimePicker.ValueChanged
+        Dim row As Object = TesttableBindingSource.Current
+        If row IsNot Nothing AndAlso Not DateTimeStampDateTimePicker.Value.Equals(row("DateTimeStamp")) Then DateTimeStampDateTimePicker.DataBindings("Value").WriteValue()
+    End Sub
+
+    ''' <summary>
+    ''' Mono's BindingNavigator ignores Enter in its position box: move to the typed row, as .NET does.
+    ''' </summary>
+    Private Sub BindingNavigatorPositionItem_KeyDown(sender As Object, e As KeyEventArgs) Handles BindingNavigatorPositionItem.KeyDown
+        Dim typed As Integer
+        If e.KeyCode = Keys.Enter AndAlso Integer.TryParse(BindingNavigatorPositionItem.Text, typed) Then TesttableBindingSource.Position = typed - 1
+    End Sub
+
+    ''' <summary>
     ''' Before the toolbar saves (UserExit 10000): Mono's ValidateChildren commits no open cell edit
     ''' of the grid.
     ''' </summary>
@@ -87,6 +114,7 @@ Public Class Form1
                 field.FormattingEnabled = True
             Next
             If TypeOf bound Is TextBox Then AddHandler CType(bound, TextBox).ModifiedChanged, AddressOf Field_ModifiedChanged
+            If TypeOf bound Is TextBox Then AddHandler bound.Validating, AddressOf Field_Validating
         Next
         AddHandler DataToolstripDataSet.Testtable.ColumnChanged, AddressOf Testtable_ColumnChanged
         ' Hooked here, after the navigator's own handler that adds the row.
