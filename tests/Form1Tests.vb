@@ -99,16 +99,16 @@ Public Class Form1Tests
     <Fact>
     Public Sub ADatePickedStaysInTheRowAndReachesTheDatabase()
         Using form As Form1 = FormHost.ShowForm1()
-            Dim picker As Control = Find(form, "DateTimeStampDateTimePicker")
+            Dim picker As DateTimePicker = CType(Find(form, "DateTimeStampDateTimePicker"), DateTimePicker)
             picker.Focus()
             For Each key As Keys In {Keys.Right, Keys.Down, Keys.Down}
                 Raise(picker, "OnKeyDown", New KeyEventArgs(key))
             Next
-            Dim picked As Date = CType(picker, DateTimePicker).Value
+            Dim picked As Date = picker.Value
             Assert.True(picked < Date.Today)
             Item(Toolbar(form), "btNext").PerformClick()
             Item(Toolbar(form), "btPrevious").PerformClick()
-            Assert.Equal(picked, CType(picker, DateTimePicker).Value)
+            Assert.Equal(picked, picker.Value)
             Assert.Equal(DataRowState.Unchanged, Row(Toolbar(form), "2").RowState)
             NavigatorItem(form, "TesttableBindingNavigatorSaveItem").PerformClick()
             Dim db As DataTable = TestDatabase.Query(TestDatabase.Current, "SELECT DateTimeStamp FROM Testtable ORDER BY ID")

@@ -113,8 +113,10 @@ Public Class Form1
             For Each field As Binding In bound.DataBindings
                 field.FormattingEnabled = True
             Next
-            If TypeOf bound Is TextBox Then AddHandler CType(bound, TextBox).ModifiedChanged, AddressOf Field_ModifiedChanged
-            If TypeOf bound Is TextBox Then AddHandler bound.Validating, AddressOf Field_Validating
+            If TypeOf bound Is TextBox Then
+                AddHandler CType(bound, TextBox).ModifiedChanged, AddressOf Field_ModifiedChanged
+                AddHandler bound.Validating, AddressOf Field_Validating
+            End If
         Next
         AddHandler DataToolstripDataSet.Testtable.ColumnChanged, AddressOf Testtable_ColumnChanged
         ' Hooked here, after the navigator's own handler that adds the row.
