@@ -36,6 +36,8 @@ Public Class StatusStripTests
             strip.StandardMessage = "Ready"
             Assert.Equal("Ready", Part(strip, "lblMessage").Text)
             strip.MessageOutTime = 1
+            ' Zero, like a negative value, keeps the interval it had.
+            strip.MessageOutTime = 0
             strip.ShowMessage = "Saved"
             Assert.Equal("Saved", Part(strip, "lblMessage").Text)
             Pump(600)
@@ -48,8 +50,22 @@ Public Class StatusStripTests
         End Using
     End Sub
 
+    Private Shared Function DateTimer(ByVal strip As advancedStatusstrip) As Timer
+        Return CType(GetType(advancedStatusstrip).GetField("_timerDT", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(strip), Timer)
+    End Function
+
     <Fact>
     Public Sub DateAndTimeShowTheCurrentValues()
+        ' Set by the host's designer code, while its form is still hidden, each starts the timer.
+        For Each show As String In {"ShowDate", "ShowTime"}
+            Dim hidden As New advancedStatusstrip()
+            Using host As New Form()
+                host.Controls.Add(hidden)
+                CallByName(hidden, show, CallType.Let, True)
+                host.Show()
+                Assert.True(DateTimer(hidden).Enabled, show)
+            End Using
+        Next
         Dim strip As New advancedStatusstrip()
         Using form As Form = Show(strip)
             strip.ShowDate = True
@@ -60,7 +76,7 @@ Public Class StatusStripTests
             Assert.True(Part(strip, "lblTime").Visible)
             Assert.Contains(Part(strip, "lblTime").Text, {minute, Date.Now.ToString("HH:mm")})
             ' Its timer keeps the labels current; its minute is shortened here.
-            Dim timer As Timer = CType(GetType(advancedStatusstrip).GetField("_timerDT", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(strip), Timer)
+            Dim timer As Timer = DateTimer(strip)
             timer.Interval = 100
             Part(strip, "lblTime").Text = "--:--"
             minute = Date.Now.ToString("HH:mm")
@@ -90,6 +106,13 @@ Public Class StatusStripTests
                 Assert.Equal(pair.Value, Shown(strip))
                 Assert.Equal(pair.Key, strip.ImagePic)
             Next
+        End Using
+        ' A picture chosen in the host's designer code stays after Load.
+        Dim chosen As New advancedStatusstrip()
+        PaintImages(chosen)
+        chosen.ImagePic = advancedStatusstrip.IMG.RedDot
+        Using form As Form = Show(chosen)
+            Assert.Equal(2, Shown(chosen))
         End Using
     End Sub
 

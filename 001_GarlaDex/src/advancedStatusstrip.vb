@@ -130,6 +130,8 @@ Public Class advancedStatusstrip
                 ' Repaint first so the new text is visible when the beep sounds.
                 Refresh()
                 If MessageBeep Then Beep()
+                ' Stopped first, so a new message gets its full time.
+                timerMessageOut.Enabled = False
                 timerMessageOut.Enabled = True
             End If
         End Set
@@ -141,9 +143,9 @@ Public Class advancedStatusstrip
         End Get
         Set(ByVal value As Integer)
             _MessageOutTime = value
-            ' Seconds become milliseconds, e.g. 5 gives 5000. A negative value is stored but
-            ' leaves the interval unchanged.
-            If value >= 0 Then timerMessageOut.Interval = value * 1000
+            ' Seconds become milliseconds, e.g. 5 gives 5000. Zero or a negative value is stored
+            ' but leaves the interval unchanged.
+            If value > 0 Then timerMessageOut.Interval = value * 1000
         End Set
     End Property
 
@@ -175,10 +177,11 @@ Public Class advancedStatusstrip
             _ShowDate = value
             lblDate.Visible = value
             ' Both texts are set now so the labels do not show their placeholders until the first
-            ' tick, 60 seconds later. timerDT runs while either label is visible.
+            ' tick, 60 seconds later. timerDT runs while either label is shown. The flags are read,
+            ' not the labels' Visible, which stays False while the host form is hidden.
             lblDate.Text = Format(Now, "Short Date")
             lblTime.Text = Format(Now, "HH:mm")
-            If lblDate.Visible Or lblTime.Visible = True Then
+            If _ShowDate Or _ShowTime Then
                 timerDT.Enabled = True
             Else
                 timerDT.Enabled = False
@@ -196,7 +199,7 @@ Public Class advancedStatusstrip
             ' This mirrors the ShowDate setter, so keep the two in step.
             lblDate.Text = Format(Now, "Short Date")
             lblTime.Text = Format(Now, "HH:mm")
-            If lblDate.Visible Or lblTime.Visible = True Then
+            If _ShowDate Or _ShowTime Then
                 timerDT.Enabled = True
             Else
                 timerDT.Enabled = False
@@ -250,13 +253,13 @@ Public Class advancedStatusstrip
     End Sub
 
     ''' <summary>
-    ''' Index 1 is the grey dot, which matches the default ImagePic of GreyDot. Docking at load
-    ''' overrides any Dock set in the designer.
+    ''' Shows the image of ImagePic, which the host may have set before Load (GreyDot by
+    ''' default). Docking at load overrides any Dock set in the designer.
     ''' </summary>
     Private Sub advStatusStrip_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'wieder da rein, sonst ist das Bild unsichtbar
 
-        lblImage.Image = ImageList1.Images(1)
+        ImagePic = _IMGpic
         Me.Dock = DockStyle.Bottom
     End Sub
 
