@@ -27,6 +27,12 @@ Public Class EditTests
             Assert.True(added.IsNew)
             Assert.Equal(41, added("Number_int"))
             Assert.Equal(10, Row(toolbar, "1")("Number_int"))
+            ' The first row of an empty table gets 1.
+            Item(toolbar, "btDelete").PerformClick()
+            Answer("Yes")
+            Item(toolbar, "mnDeleteAll").PerformClick()
+            Item(toolbar, "btAddNew").PerformClick()
+            Assert.Equal(1, CType(toolbar.BS.Current, DataRowView)("Number_int"))
         End Using
     End Sub
 
@@ -117,6 +123,14 @@ Public Class EditTests
             Assert.Equal(DataRowState.Modified, Row(toolbar, "2").RowState)
             Assert.True(CDate(Row(toolbar, "2")("DateTimeStamp")) > before)
             Assert.Equal(DataRowState.Unchanged, Row(toolbar, "3").RowState)
+
+            ' The host vetoes committing a new row as its edit starts; the next action still runs.
+            AddHandler toolbar.UserExit, Sub(no, current) If no = 10004 Then toolbar.killAction = True
+            Item(toolbar, "btAddNew").PerformClick()
+            Raise(Find(form, "CharsTextBox"), "OnEnter", EventArgs.Empty)
+            Assert.True(CType(toolbar.BS.Current, DataRowView).IsNew)
+            Item(toolbar, "mnBookmarkCurrent").PerformClick()
+            Assert.Equal(4, toolbar.BookmarkedPosition)
         End Using
     End Sub
 
@@ -190,8 +204,12 @@ Public Class EditTests
             Item(toolbar, "btDelete").PerformClick()
             Answer("Yes")
             Item(toolbar, "mnDeleteAll").PerformClick()
-            Assert.Equal(0, table.Rows.Count)
+            Assert.Equal(0, toolbar.BS.Count)
             Assert.Empty(errors)
+            ' A save removes them from the database.
+            Item(toolbar, "btSave").PerformClick()
+            Assert.Equal(0, table.Rows.Count)
+            Assert.Null(TestDatabase.SavedChars("1"))
         End Using
     End Sub
 
@@ -199,12 +217,22 @@ Public Class EditTests
     Public Sub ABookmarkedPositionCanBeJumpedBackTo()
         Using form As Form1 = FormHost.ShowForm1()
             Dim toolbar As RensaTra.DataToolbar = FormHost.Toolbar(form)
+            ' The host vetoes each action once; the retry goes through.
+            Dim vetoed As New List(Of Integer)
+            AddHandler toolbar.UserExit, Sub(no, current)
+                                             If Not vetoed.Contains(no) Then toolbar.killAction = True
+                                             vetoed.Add(no)
+                                         End Sub
             Item(toolbar, "btLast").PerformClick()
             Item(toolbar, "btBookmark").PerformClick()
+            Item(toolbar, "mnBookmarkCurrent").PerformClick()
+            Assert.Equal(-1, toolbar.BookmarkedPosition)
             Item(toolbar, "mnBookmarkCurrent").PerformClick()
             Assert.Equal(3, toolbar.BookmarkedPosition)
             Item(toolbar, "btFirst").PerformClick()
             Item(toolbar, "btBookmark").PerformClick()
+            Item(toolbar, "mnJump").PerformClick()
+            Assert.Equal(0, toolbar.BS.Position)
             Item(toolbar, "mnJump").PerformClick()
             Assert.Equal(3, toolbar.BS.Position)
         End Using

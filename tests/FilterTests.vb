@@ -24,6 +24,11 @@ Public Class FilterTests
             Item(toolbar, "mnFilterDeactivate").PerformClick()
             Assert.Equal(4, toolbar.BS.Count)
             Assert.Equal("1|4", Item(toolbar, "lblPosition").Text)
+            ' The host removes a filter by setting an empty Filterstring.
+            Filter(toolbar, "Number", ">", "25")
+            toolbar.Filterstring = ""
+            Assert.Equal(4, toolbar.BS.Count)
+            Assert.Equal("", toolbar.Filterstring)
         End Using
     End Sub
 
@@ -62,8 +67,21 @@ Public Class FilterTests
             Assert.Equal("[Number_int] <= 20", toolbar.Filterstring)
             Assert.Equal(2, toolbar.BS.Count)
             Filter(toolbar, "Date", ">", "3/1/2026")
-            Assert.Equal("[DateTimeStamp] > #3/1/2026#", toolbar.Filterstring)
+            Assert.Equal("[DateTimeStamp] > #03/01/2026 00:00:00#", toolbar.Filterstring)
             Assert.Equal(2, toolbar.BS.Count)
+            ' A German user types the date and the number in German.
+            Dim before As CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+            Try
+                Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
+                Filter(toolbar, "Date", ">", "13.03.2026")
+                Assert.Equal("[DateTimeStamp] > #03/13/2026 00:00:00#", toolbar.Filterstring)
+                Assert.Equal(2, toolbar.BS.Count)
+                Filter(toolbar, "Number", ">", "25,5")
+                Assert.Equal("[Number_int] > 25.5", toolbar.Filterstring)
+                Assert.Equal(2, toolbar.BS.Count)
+            Finally
+                Threading.Thread.CurrentThread.CurrentCulture = before
+            End Try
         End Using
     End Sub
 

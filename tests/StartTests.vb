@@ -35,6 +35,7 @@ Public Class StartTests
         ' Activating the filter with no column chosen reports String21.
         Item(toolbar, "mnFilterActivate").PerformClick()
         Assert.Equal(expected, said)
+        Assert.Equal(New CultureInfo(culture).NumberFormat.NumberGroupSeparator, toolbar.GroupeSeparator)
     End Sub
 
 End Class

@@ -183,6 +183,7 @@ Partial Public Class DataToolbar
 
                     Else
                         '**new in version 2.0.0
+                        BS.Filter = value
                         btFilter.Image = My.Resources.DBFilter
                         mnFilterActivate.Checked = False
                         mnFilterDeactivate.Enabled = False

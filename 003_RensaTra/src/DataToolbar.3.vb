@@ -24,19 +24,19 @@ Partial Public Class DataToolbar
                             End If
                         End If
                     ElseIf ColumnType = GetType(System.DateTime) Then
-                        ' Date columns accept only digits, a colon and the date separator of
-                        ' CurrentCultureInfo. With "/" as separator, "3/14/2024" passes but
+                        ' Date columns accept only digits, a colon, Backspace and the date separator
+                        ' of CurrentCultureInfo. With "/" as separator, "3/14/2024" passes but
                         ' "3.14.2024" does not.
-                        CriteriaCharSet = CurrentCultureInfo.DateTimeFormat.DateSeparator & "0123456789:"
+                        CriteriaCharSet = CurrentCultureInfo.DateTimeFormat.DateSeparator & "0123456789:" & vbBack
                         If InStr(CriteriaCharSet, e.KeyChar) < 1 Then
                             e.Handled = True
                             Beep()
                             Message(1045, rm.GetString("String21"))
                         End If
                     Else
-                        ' Every other column type is treated as numeric. Only signs, comma, dot
-                        ' and digits are let through.
-                        CriteriaCharSet = "+-,.0123456789"
+                        ' Every other column type is treated as numeric. Only signs, comma, dot,
+                        ' digits and Backspace are let through.
+                        CriteriaCharSet = "+-,.0123456789" & vbBack
                         If InStr(CriteriaCharSet, e.KeyChar) < 1 Then
                             e.Handled = True
                             Beep()
@@ -431,8 +431,9 @@ Partial Public Class DataToolbar
                 If HighValueColumn <> "" Then
                     BS.Current.row.beginedit()
                     ' When HighValueColumn is set, the new row gets the column's current maximum
-                    ' plus one. A maximum of 41 gives 42.
-                    BS.Current.row.item(HighValueColumn) = oDT.Compute("Max([" & HighValueColumn & "])", "") + 1
+                    ' plus one. A maximum of 41 gives 42; a column with no value (DBNull) gives 1.
+                    Dim objMax As Object = oDT.Compute("Max([" & HighValueColumn & "])", "")
+                    BS.Current.row.item(HighValueColumn) = If(IsDBNull(objMax), 0, objMax) + 1
                     ' Pushes the value written straight into the row out to the bound controls.
                     BS.ResetBindings(False)
                 End If
@@ -463,8 +464,9 @@ Partial Public Class DataToolbar
                     If HighValueColumn <> "" Then
                         strHighValueColumn = HighValueColumn
                         ' The next value is computed once, before any field of the new row is
-                        ' filled.
-                        intHighValue = oDT.Compute("Max([" & strHighValueColumn & "])", "") + 1
+                        ' filled. A column with no value (DBNull) gives 1.
+                        Dim objMax As Object = oDT.Compute("Max([" & strHighValueColumn & "])", "")
+                        intHighValue = If(IsDBNull(objMax), 0, objMax) + 1
                     End If
                     rowNew = BS.Current.row
                     rowNew.BeginEdit()
@@ -518,8 +520,8 @@ Partial Public Class DataToolbar
                     lblPosition.Visible = True
                     doAlignment()
                 End If
-            ElseIf Not IsNumeric(e.KeyChar) And Not Keys.Escape Then
-                ' The pressed key is non-numeric; discard it
+            ElseIf Not IsNumeric(e.KeyChar) And e.KeyChar <> ChrW(Keys.Escape) And e.KeyChar <> ChrW(Keys.Back) Then
+                ' The pressed key is non-numeric and neither Escape nor Backspace; discard it
                 e.Handled = True
                 Beep()
             End If

@@ -88,6 +88,7 @@ Partial Public Class DataToolbar
         On Error Resume Next
         lblPosition.Visible = False
         tbPosition.Visible = True
+        doAlignment()
 
     End Sub
 
@@ -212,6 +213,8 @@ Partial Public Class DataToolbar
             ' The list is rebuilt on every opening so the counts match the table at that moment.
             ' Clearing first keeps only one hosted list.
             ContextMenuStrip1.Items.Clear()
+            ' The list of the last opening is released, so its window handle does not pile up.
+            If Not IsNothing(mnListInfo) Then mnListInfo.Dispose()
 
             mnListInfo = New ListView()
 
@@ -508,6 +511,10 @@ Partial Public Class DataToolbar
         Catch ex As Exception
 
             RaiseEvent DTerror(10004, ex.Message)
+
+        Finally
+            ' A veto holds for this commit only.
+            killAction = False
 
         End Try
 

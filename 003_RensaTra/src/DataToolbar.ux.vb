@@ -75,7 +75,7 @@ Partial Public Class DataToolbar
     Private Sub mnRejectFiltered_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnRejectFiltered.Click
         Try
             Cursor.Current = Cursors.WaitCursor
-            RaiseEvent UserExit(1012, BS.Current)
+            RaiseEvent UserExit(1013, BS.Current)
             If killAction = False Then
                 Message(1013, rm.GetString("String8"))
                 ' Only rows with pending changes are selected. Unchanged rows are left out, so
@@ -166,7 +166,7 @@ Partial Public Class DataToolbar
             Else : Message(1022, rm.GetString("String20"))
             End If
         Catch exc As Exception
-            RaiseEvent DTerror(1021, exc.Message)
+            RaiseEvent DTerror(1022, exc.Message)
         Finally
             Cursor.Current = Cursors.Default
             killAction = False
@@ -216,9 +216,11 @@ Partial Public Class DataToolbar
             RaiseEvent UserExit(1024, BS.Current)
             If killAction = False And oDT.Rows.Count > 0 Then
                 If MsgBox(rm.GetString("String14"), MsgBoxStyle.Question + MsgBoxStyle.YesNo, rm.GetString("11")) = MsgBoxResult.Yes Then
-                    ' Rows.Clear removes the rows outright instead of marking them Deleted. No
-                    ' Deleted rows remain for an update, and RejectChanges cannot bring them back.
-                    oDT.Rows.Clear()
+                    ' Each row is marked Deleted (an added one is dropped), so a save removes them
+                    ' from the database too, and RejectChanges can bring them back.
+                    For Each r As DataRow In oDT.Select()
+                        r.Delete()
+                    Next
                     BookmarkedPosition = -1
                     Message(1024, rm.GetString("15"))
 
@@ -271,6 +273,8 @@ Partial Public Class DataToolbar
             End If
         Catch exc As Exception
             RaiseEvent DTerror(1032, exc.Message)
+        Finally
+            killAction = False
         End Try
     End Sub
 
@@ -285,6 +289,7 @@ Partial Public Class DataToolbar
             End If
         Catch exc As Exception
             RaiseEvent DTerror(1033, exc.Message)
+        Finally
             killAction = False
         End Try
     End Sub
@@ -340,17 +345,20 @@ Partial Public Class DataToolbar
                             strFilterCriterium &= "'" & tbFilterValue.Text.Replace("'", "''") & "'"
                         Case GetType(DateTime)
                             If IsDate(tbFilterValue.Text) Then
-                                ' # delimits a date literal in DataColumn expression syntax.
-                                strFilterCriterium &= "#" & tbFilterValue.Text & "#"
+                                ' # delimits a date literal in DataColumn expression syntax, which
+                                ' reads it in the invariant culture: the date typed in the user's
+                                ' culture is written there, e.g. 13.03.2026 as 03/13/2026 00:00:00.
+                                strFilterCriterium &= "#" & CDate(tbFilterValue.Text).ToString(Globalization.CultureInfo.InvariantCulture) & "#"
                             Else
                                 RaiseEvent DTerror(1042, rm.GetString("String17"))
                                 strFilterCriterium = ""
                             End If
                         Case Else
                             ' Any type other than String or DateTime is treated as numeric, so the
-                            ' value is inserted without delimiters.
+                            ' value is inserted without delimiters, in the invariant culture that
+                            ' the expression reads: 25,5 typed in German becomes 25.5.
                             If IsNumeric(tbFilterValue.Text) Then
-                                strFilterCriterium &= tbFilterValue.Text
+                                strFilterCriterium &= CDbl(tbFilterValue.Text).ToString(Globalization.CultureInfo.InvariantCulture)
                             Else
                                 RaiseEvent DTerror(1042, rm.GetString("String18"))
                                 strFilterCriterium = ""
@@ -358,7 +366,8 @@ Partial Public Class DataToolbar
                     End Select
                 End If
                 RaiseEvent UserExit(1042, BS.Current)
-                If killAction = False Then
+                ' A value that raised DTerror above leaves the criterion empty: nothing is applied.
+                If killAction = False And strFilterCriterium <> "" Then
                     Filterstring = strFilterCriterium
                     ' Filtering changes which rows are visible and their positions, so an existing
                     ' bookmark index is no longer meaningful.
@@ -366,6 +375,7 @@ Partial Public Class DataToolbar
                     mnFilterActivate.Checked = True
                     showPosition()
                     If BS.Count = 0 Then Message(1042, rm.GetString("String19"))
+                Else
                     Message(1042, rm.GetString("String20"))
                 End If
             Else

@@ -59,7 +59,7 @@ Partial Public Class DataToolbar
     ''' Above it, CurrentCultureInfo would still be Nothing.
     ''' </summary>
     Public DecSeparator As String = CurrentCultureInfo.NumberFormat.NumberDecimalSeparator
-    Public GroupeSeparator As String = CurrentCultureInfo.NumberFormat.NumberDecimalSeparator
+    Public GroupeSeparator As String = CurrentCultureInfo.NumberFormat.NumberGroupSeparator
     ''' <summary>
     ''' For a German culture, "de" becomes "DE".
     ''' </summary>
