@@ -57,13 +57,13 @@ Public Class StatusStripTests
     <Fact>
     Public Sub DateAndTimeShowTheCurrentValues()
         ' Set by the host's designer code, while its form is still hidden, each starts the timer.
-        For Each show As String In {"ShowDate", "ShowTime"}
+        For Each setting As String In {"ShowDate", "ShowTime"}
             Dim hidden As New advancedStatusstrip()
             Using host As New Form()
                 host.Controls.Add(hidden)
-                CallByName(hidden, show, CallType.Let, True)
+                CallByName(hidden, setting, CallType.Let, True)
                 host.Show()
-                Assert.True(DateTimer(hidden).Enabled, show)
+                Assert.True(DateTimer(hidden).Enabled, setting)
             End Using
         Next
         Dim strip As New advancedStatusstrip()
