@@ -3,9 +3,9 @@
 # is absent, and starts IxteTra.exe under Mono (under xvfb-run where there is no display).
 set -euo pipefail
 cd "$(dirname "$0")"
-dotnet build 002_IxteTra/src/IxteTra.vbproj
-out=002_IxteTra/src/bin/Debug/net48
-[ -f "$out/DataToolstrip.db" ] || sqlite3 "$out/DataToolstrip.db" < 002_IxteTra/src/DataToolstrip.sql
+dotnet build IxteTra/IxteTra.vbproj
+out=IxteTra/bin/Debug/net48
+[ -f "$out/DataToolstrip.db" ] || sqlite3 "$out/DataToolstrip.db" < IxteTra/DataToolstrip.sql
 export MONO_IOMAP=all
 if [ -n "${DISPLAY:-}" ]; then
     exec mono "$out/IxteTra.exe"
