@@ -213,7 +213,7 @@ Public Class advancedStatusstrip
         End Get
     End Property
 
-    Private Sub timerMessageFlash_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerFlash.Tick
+    Private Sub timerFlash_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerFlash.Tick
         lblMessage.Visible = Not lblDate.Visible
         ShowMessage = ""
         Refresh()
