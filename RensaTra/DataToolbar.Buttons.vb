@@ -210,7 +210,6 @@ Partial Public Class DataToolbar
 
     Private Sub mnSortASC_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnSortASC.Click
         Try
-            Dim strSortString As String = ""
             Cursor.Current = Cursors.WaitCursor
             ' The host is told before the sort. If its handler sets killAction, the sort is
             ' skipped and a message is raised instead.
@@ -218,9 +217,8 @@ Partial Public Class DataToolbar
             If comboSortColumn.SelectedIndex >= 0 And comboSortColumn.SelectedIndex <= UBound(strSortColumnNames) Then
                 If Not (killAction) Then
                     ' Brackets keep column names with spaces valid, e.g. "[Last Name] ASC".
-                    strSortString = "[" & strSortColumnNames(comboSortColumn.SelectedIndex) & "] " & "ASC"
                     Me.BookmarkedPosition = -1
-                    Me.SortString = strSortString
+                    Me.SortString = "[" & strSortColumnNames(comboSortColumn.SelectedIndex) & "] ASC"
                 Else
                     Message(1052, rm.GetString("String20"))
                 End If
@@ -239,13 +237,11 @@ Partial Public Class DataToolbar
 
     Private Sub mnSortDESC_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnSortDESC.Click
         Try
-            Dim strSortString As String = ""
             Cursor.Current = Cursors.WaitCursor
             RaiseEvent UserExit(1053, BS.Current)
             If comboSortColumn.SelectedIndex >= 0 And comboSortColumn.SelectedIndex <= UBound(strSortColumnNames) Then
                 If Not (killAction) Then
-                    strSortString = "[" & strSortColumnNames(comboSortColumn.SelectedIndex) & "] " & "DESC"
-                    Me.SortString = strSortString
+                    Me.SortString = "[" & strSortColumnNames(comboSortColumn.SelectedIndex) & "] DESC"
                     Me.BookmarkedPosition = -1
                 Else
                     Message(1053, rm.GetString("String20"))

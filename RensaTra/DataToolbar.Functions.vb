@@ -6,14 +6,11 @@ Partial Public Class DataToolbar
 #Region "enumerations"
 
     Enum ToolbarButtonWidth
-        small = 1
-        ' width 18
-        medium = 2
-        ' width 24
-        big = 3
+        small = 1 ' width 18
+        medium = 2 ' width 24
+        big = 3 ' width 30
     End Enum
 
-    ' width 30
     'toolbar aliniere
     Enum AlignToolbarItems
         left = 1
@@ -50,7 +47,7 @@ Partial Public Class DataToolbar
     Private Sub btRowState_MouseHover(sender As Object, e As System.EventArgs) Handles btRowState.MouseHover
 
         On Error Resume Next
-        Dim txTmp As String = ""
+        Dim txToolTip As String = ""
 
         If Not IsNothing(BS.Current) Then
 
@@ -59,16 +56,16 @@ Partial Public Class DataToolbar
             Select Case BS.Current.row.rowstate
 
                 Case DataRowState.Added
-                    txTmp = rm.GetString("String22")
+                    txToolTip = rm.GetString("String22")
                 Case DataRowState.Detached
-                    txTmp = rm.GetString("String23")
+                    txToolTip = rm.GetString("String23")
                 Case DataRowState.Modified
-                    txTmp = rm.GetString("String24")
+                    txToolTip = rm.GetString("String24")
                 Case DataRowState.Unchanged
-                    txTmp = rm.GetString("String25")
+                    txToolTip = rm.GetString("String25")
             End Select
 
-            btRowState.ToolTipText = txTmp
+            btRowState.ToolTipText = txToolTip
 
         Else
             btRowState.AutoToolTip = True
@@ -113,15 +110,13 @@ Partial Public Class DataToolbar
             ' modified, deleted, spacer, current-row header and current-row state.
             Dim LVitems(9) As ListViewItem
             Dim LVmessage(1) As String
-            Dim myFontItalic As New System.Drawing.Font("Arial", 10, FontStyle.Bold Or FontStyle.Underline, GraphicsUnit.Point)
+            Dim myFontBoldUnderline As New System.Drawing.Font("Arial", 10, FontStyle.Bold Or FontStyle.Underline, GraphicsUnit.Point)
             Dim myFont As New System.Drawing.Font("Arial", 8)
 
             Dim Ndeleted As Integer = 0
-            Dim AllCount As Integer = 0
             Dim Nadded As Integer = 0
             Dim Ndetached As Integer = 0
             Dim Nmodified As Integer = 0
-            Dim Nerrors As Integer = 0
 
             ' Calculate totals
             If Not IsNothing(oDT.GetChanges(DataRowState.Detached)) Then _
@@ -139,7 +134,7 @@ Partial Public Class DataToolbar
             LVmessage(0) = rm.GetString("String33")
             LVmessage(1) = "Info"
             LVitems(0) = New ListViewItem(LVmessage)
-            LVitems(0).Font = myFontItalic
+            LVitems(0).Font = myFontBoldUnderline
 
             LVmessage(0) = rm.GetString("String35")
             LVmessage(1) = oDT.Rows.Count.ToString
@@ -181,7 +176,7 @@ Partial Public Class DataToolbar
             LVmessage(0) = rm.GetString("String34")
             LVmessage(1) = " "
             LVitems(8) = New ListViewItem(LVmessage)
-            LVitems(8).Font = myFontItalic
+            LVitems(8).Font = myFontBoldUnderline
 
             ' A Deleted current row matches no case, so the last item keeps the String34 text from
             ' the item above.
@@ -391,8 +386,8 @@ Partial Public Class DataToolbar
     ''' </summary>
     Public Sub showPosition()
 
-        Dim NoOfItems As Integer
-        Dim NumberOfItems As Integer
+        Dim NoOfListItems As Integer
+        Dim NoOfTableRows As Integer
 
         Dim Position As Integer
 
@@ -404,8 +399,8 @@ Partial Public Class DataToolbar
 
             Dim txValue As String = ""
 
-            NoOfItems = BS.Count
-            NumberOfItems = oDT.Rows.Count
+            NoOfListItems = BS.Count
+            NoOfTableRows = oDT.Rows.Count
 
             Position = -1
 
@@ -414,12 +409,12 @@ Partial Public Class DataToolbar
             End If
 
 
-            txValue = Format(Position, "#,##0") & "|" & Format(NumberOfItems, "#,##0")
+            txValue = Format(Position, "#,##0") & "|" & Format(NoOfTableRows, "#,##0")
 
 
             If BS.Filter <> "" Then
 
-                txValue = txValue & "|" & "F: " & Format(NoOfItems, "#,##0")
+                txValue = txValue & "|" & "F: " & Format(NoOfListItems, "#,##0")
 
             End If
 

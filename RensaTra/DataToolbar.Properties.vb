@@ -98,22 +98,22 @@ Partial Public Class DataToolbar
         Set(value As String)
             Dim strFilterColumnArray() As String
             Dim strFilterColumnDefinition() As String
-            Dim strFilterColumnDefinitionArray() As Char
+            Dim chrFilterColumnSeparator() As Char
             Dim j As Integer
             Try
                 strFilterColumns = value
                 If Not IsNothing(value) Then
                     '** new in version 2.0.0
-                    strFilterColumnDefinitionArray = New Char() {";"c} 'array that tells the system to cut the string where ";" occures 
+                    chrFilterColumnSeparator = New Char() {";"c} 'array that tells the system to cut the string where ";" occures 
                     ' Example: "Name,Customer;Town,City" gives names {"Name","Town"} and captions
                     ' {"Customer","City"}, both indexed alike.
-                    strFilterColumnDefinition = value.Split(strFilterColumnDefinitionArray)
+                    strFilterColumnDefinition = value.Split(chrFilterColumnSeparator)
                     If strFilterColumnDefinition.Length > 0 Then
                         ReDim strFilterColumnNames(strFilterColumnDefinition.Length - 1)
                         ReDim strFilterColumnCaptions(strFilterColumnDefinition.Length - 1)
                         For j = 0 To strFilterColumnDefinition.Length - 1
-                            strFilterColumnDefinitionArray = New Char() {","c}
-                            strFilterColumnArray = strFilterColumnDefinition(j).Split(strFilterColumnDefinitionArray)
+                            chrFilterColumnSeparator = New Char() {","c}
+                            strFilterColumnArray = strFilterColumnDefinition(j).Split(chrFilterColumnSeparator)
                             ' An entry that does not split into exactly two parts leaves Nothing
                             ' at its index, so names and captions keep the same positions.
                             If strFilterColumnArray.Length = 2 Then
@@ -216,20 +216,20 @@ Partial Public Class DataToolbar
         Set(value As String)
             Dim strSortColumnArray() As String
             Dim strSortColumnDefinition() As String
-            Dim strSortColumnDefinitionArray() As Char
+            Dim chrSortColumnSeparator() As Char
             Dim j As Integer
 
             Try
                 strSortColumns = value
                 If Not IsNothing(value) Then
-                    strSortColumnDefinitionArray = New Char() {";"c} 'array that tells the system to cut the string where ";" occures 
-                    strSortColumnDefinition = value.Split(strSortColumnDefinitionArray)
+                    chrSortColumnSeparator = New Char() {";"c} 'array that tells the system to cut the string where ";" occures 
+                    strSortColumnDefinition = value.Split(chrSortColumnSeparator)
                     If strSortColumnDefinition.Length > 0 Then
                         ReDim strSortColumnNames(strSortColumnDefinition.Length - 1)
                         ReDim strSortColumnCaptions(strSortColumnDefinition.Length - 1)
                         For j = 0 To strSortColumnDefinition.Length - 1
-                            strSortColumnDefinitionArray = New Char() {","c}
-                            strSortColumnArray = strSortColumnDefinition(j).Split(strSortColumnDefinitionArray)
+                            chrSortColumnSeparator = New Char() {","c}
+                            strSortColumnArray = strSortColumnDefinition(j).Split(chrSortColumnSeparator)
                             If strSortColumnArray.Length = 2 Then
                                 strSortColumnNames(j) = strSortColumnArray(0)
                                 strSortColumnCaptions(j) = strSortColumnArray(1)
@@ -407,16 +407,16 @@ Partial Public Class DataToolbar
         Set(value As ToolbarButtonWidth)
             Try
                 intButtonSize = CInt(value)
-                ' Only 1, 2 and 3 change the size; any other value is still stored but keeps the
-                ' current image size and height.
+                ' Only small, medium and big change the size; any other value is still stored but
+                ' keeps the current image size and height.
                 Select Case value
-                    Case 1 'small
+                    Case ToolbarButtonWidth.small
                         TS.ImageScalingSize = New System.Drawing.Size(16, 16)
                         TS.Height = 25
-                    Case 2 'middle 
+                    Case ToolbarButtonWidth.medium
                         TS.ImageScalingSize = New System.Drawing.Size(24, 24)
                         TS.Height = 29
-                    Case 3 'large
+                    Case ToolbarButtonWidth.big
                         TS.ImageScalingSize = New System.Drawing.Size(32, 32)
                         TS.Height = 39
                 End Select

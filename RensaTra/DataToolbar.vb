@@ -101,11 +101,10 @@ Partial Public Class DataToolbar
     Private strUpdateColumnName As String = ""
     Private strHighValueColumnName As String = ""
     Private intBookmarkedPosition As Object = -1
-    Private intToolbarAlignment As Int32 = 1
-    Private intButtonSize As Int32 = 2
+    Private intToolbarAlignment As Int32 = AlignToolbarItems.left
+    Private intButtonSize As Int32 = ToolbarButtonWidth.medium
     ''' <summary>
     ''' Upper bound 4 gives five slots, indices 0 to 4.
     ''' </summary>
     Private strFilterMemory(4) As String
-    Private x As Integer = -1
 End Class
