@@ -427,9 +427,8 @@ Partial Public Class DataToolbar
                 If HighValueColumn <> "" Then
                     BS.Current.row.beginedit()
                     ' When HighValueColumn is set, the new row gets the column's current maximum
-                    ' plus one. A maximum of 41 gives 42; a column with no value (DBNull) gives 1.
-                    Dim objMax As Object = oDT.Compute("Max([" & HighValueColumn & "])", "")
-                    BS.Current.row.item(HighValueColumn) = If(IsDBNull(objMax), 0, objMax) + 1
+                    ' plus one. A maximum of 41 gives 42.
+                    BS.Current.row.item(HighValueColumn) = NextHighValue(HighValueColumn)
                     ' Pushes the value written straight into the row out to the bound controls.
                     BS.ResetBindings(False)
                 End If
@@ -460,9 +459,8 @@ Partial Public Class DataToolbar
                     If HighValueColumn <> "" Then
                         strHighValueColumn = HighValueColumn
                         ' The next value is computed once, before any field of the new row is
-                        ' filled. A column with no value (DBNull) gives 1.
-                        Dim objMax As Object = oDT.Compute("Max([" & strHighValueColumn & "])", "")
-                        intHighValue = If(IsDBNull(objMax), 0, objMax) + 1
+                        ' filled.
+                        intHighValue = NextHighValue(strHighValueColumn)
                     End If
                     rowNew = BS.Current.row
                     rowNew.BeginEdit()
@@ -485,6 +483,14 @@ Partial Public Class DataToolbar
             killAction = False
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The column's maximum plus one; a column with no value (DBNull) gives 1.
+    ''' </summary>
+    Private Function NextHighValue(ByVal column As String) As Object
+        Dim objMax As Object = oDT.Compute("Max([" & column & "])", "")
+        Return If(IsDBNull(objMax), 0, objMax) + 1
+    End Function
 
     Private Sub btSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btSave.Click
         Try
